@@ -50,6 +50,8 @@ Partial Class frmPreview
         '
         'frmPreview
         '
+        'SetForm fits the form to the host window, so it is not scaled to its font when it loads.
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 12)
         Me.BackColor = System.Drawing.Color.Black
         Me.ClientSize = New System.Drawing.Size(144, 118)
