@@ -11,7 +11,7 @@ Public Class PreviewTests
             Dim inHost As String = """frmPreview"": ()  152x112+0+0"
             Assert.Contains(inHost, WaitForWindows("-children -id " & host.Handle.ToInt32(), inHost))
         Finally
-            preview.Kill()
+            If Not preview.HasExited Then preview.Kill()
             host.Close()
         End Try
     End Sub
