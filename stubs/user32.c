@@ -58,12 +58,13 @@ int GetWindowLong(int hwnd, int index)
 /* Returns the value it replaces, as Windows does. */
 int SetWindowLong(int hwnd, int index, int value)
 {
-    int i = findLong(hwnd, index), old = GetWindowLong(hwnd, index);
-    if (i == longCount) {
-        if (longCount == sizeof longs / sizeof longs[0])
-            return 0;
+    int i = findLong(hwnd, index), old = 0;
+    if (i < longCount)
+        old = longs[i].value;
+    else if (longCount == sizeof longs / sizeof longs[0])
+        return 0;
+    else
         longCount++;
-    }
     longs[i].hwnd = hwnd;
     longs[i].index = index;
     longs[i].value = value;
