@@ -21,6 +21,7 @@ Module modMain
             ' with the same name is already running.
             If UBound(System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess.ProcessName)) > 0 Then
                 System.Windows.Forms.Application.Exit()
+                Exit Sub
             End If
             Dim sArg() As String
             sArg = System.Environment.GetCommandLineArgs()
