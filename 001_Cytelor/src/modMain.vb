@@ -69,7 +69,6 @@ Module modMain
         Dim lngHwnd As Integer
         ' A non-numeric handle throws here and reaches the message box in Main.
         lngHwnd = Integer.Parse(arg)
-        Dim apiWin As New clsWinAPI
         Dim rectX As New clsWinAPI.RECT
         'APIで、上の開始位置をアクティブにしている間は、親の位置を取ります
         Call clsWinAPI.GetClientRect(lngHwnd, rectX)
