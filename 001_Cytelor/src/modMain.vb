@@ -86,17 +86,17 @@ Module modMain
         Dim lngStyle As Integer
         '今、私たちは以前にフォームのハンドラを取得します。
         '・フォームのウィンドウスタイルがWinAPI呼び出しによって任されています。
-        lngStyle = clsWinAPI.GetWindowLong(CInt(frm.Handle.ToInt32), -16)
+        lngStyle = clsWinAPI.GetWindowLong(frm.Handle.ToInt32, -16)
         ' WS_CHILD must be set in GWL_STYLE (-16) before SetParent, so the form is drawn and
         ' clipped as a child of the host.
         lngStyle = lngStyle Or &H40000000
 
-        clsWinAPI.SetWindowLong(CInt(frm.Handle.ToInt32()), -16, lngStyle)
-        clsWinAPI.SetParent(CInt(frm.Handle.ToInt32), lngHwnd)
+        clsWinAPI.SetWindowLong(frm.Handle.ToInt32(), -16, lngStyle)
+        clsWinAPI.SetParent(frm.Handle.ToInt32, lngHwnd)
         ' -8 is GWL_HWNDPARENT, which sets the owner to the host window as well.
-        clsWinAPI.SetWindowLong(CInt(frm.Handle.ToInt32), -8, lngHwnd)
+        clsWinAPI.SetWindowLong(frm.Handle.ToInt32, -8, lngHwnd)
         ' 84 = SWP_NOZORDER (4) + SWP_NOACTIVATE (16) + SWP_SHOWWINDOW (64).
-        clsWinAPI.SetWindowPos(CInt(frm.Handle.ToInt32), 0, rectX.left, 0, rectX.right, rectX.bottom, 84)
+        clsWinAPI.SetWindowPos(frm.Handle.ToInt32, 0, rectX.left, 0, rectX.right, rectX.bottom, 84)
 
     End Sub
     Public Sub Check_ini_file()
